@@ -76,7 +76,11 @@ Public Class Form1
 
             Dim bytes() As Byte = System.Text.Encoding.ASCII.GetBytes(TextBox_Send.Text)
 
-            UdpSender.Send(bytes, bytes.Length, TextBox_IP.Text, TextBox_Port.Text)
+            Try
+                UdpSender.Send(bytes, bytes.Length, TextBox_IP.Text, TextBox_Port.Text)
+            Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+            End Try
 
         End If
 
