@@ -67,7 +67,7 @@ Public Class Form1
     End Sub
 
 
-    Private Sub Button1_Click_1(sender As Object, e As EventArgs) Handles Button_Send.Click
+    Private Sub Button_Send_Click(sender As Object, e As EventArgs) Handles Button_Send.Click
         If UdpSender Is Nothing Then
             UdpSender = New System.Net.Sockets.UdpClient
         End If
