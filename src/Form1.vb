@@ -3,7 +3,7 @@ Public Class Form1
     '<summary>
     ' Create an event that will call a delegate to invoke the method to write
     'text to the TextBox in the main form
-    Delegate Sub DelegateWriteRtf(ByVal t As String)
+    Delegate Sub DelegateWriteReceivedMsg(ByVal t As String)
 
    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
@@ -58,7 +58,7 @@ Public Class Form1
 
         ' receive runs on a worker thread, so text reaches the TextBox through Invoke.
         If TextBox_Received.InvokeRequired Then
-            Dim MyDelegate As New DelegateWriteRtf(AddressOf WriteReceivedMsg)
+            Dim MyDelegate As New DelegateWriteReceivedMsg(AddressOf WriteReceivedMsg)
             TextBox_Received.Invoke(MyDelegate, s)
         Else
             TextBox_Received.AppendText(s & vbCrLf)
