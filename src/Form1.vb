@@ -39,9 +39,7 @@ Public Class Form1
         ' ep no longer holds the listening endpoint.
         bytes = UdpListener.EndReceive(ar, ep)
 
-        Dim s As String = System.Text.Encoding.ASCII.GetString(bytes)
-
-        WriteReceivedMsg(s)
+        WriteReceivedMsg(System.Text.Encoding.ASCII.GetString(bytes))
 
 
         If ar.IsCompleted Then
@@ -58,8 +56,7 @@ Public Class Form1
 
         ' receive runs on a worker thread, so text reaches the TextBox through Invoke.
         If TextBox_Received.InvokeRequired Then
-            Dim MyDelegate As New DelegateWriteReceivedMsg(AddressOf WriteReceivedMsg)
-            TextBox_Received.Invoke(MyDelegate, s)
+            TextBox_Received.Invoke(New DelegateWriteReceivedMsg(AddressOf WriteReceivedMsg), s)
         Else
             TextBox_Received.AppendText(s & vbCrLf)
             
